@@ -1,0 +1,19 @@
+Public Class Main
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Main is the startup form; hidden, it leaves only the tray icon.
+        Me.Visible = False
+    End Sub
+
+    Private Sub QuitToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
+        Form1.Show()
+    End Sub
+
+    Private Sub QuitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem1.Click
+        ' Closing Main ends the application, since shutdown follows the main form.
+        Me.Close()
+    End Sub
+
+    Private Sub NotifyIcon1_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
+        Form1.Show()
+    End Sub
+End Class
