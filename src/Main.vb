@@ -9,6 +9,9 @@ Public Class Main
     End Sub
 
     Private Sub QuitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem1.Click
+        ' Mono's NotifyIcon leaves itself out of components, so Main's Dispose would not remove it;
+        ' left to its finalizer, it reaches X after the program has shut X down.
+        Me.NotifyIcon1.Dispose()
         ' Closing Main ends the application, since shutdown follows the main form.
         Me.Close()
     End Sub
