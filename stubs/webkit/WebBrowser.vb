@@ -30,7 +30,7 @@ Namespace Mono.WebKit
         Public Property TypeName As String Implements IRemotingTypeInfo.TypeName
 
         Public Function CanCastTo(fromType As Type, o As Object) As Boolean Implements IRemotingTypeInfo.CanCastTo
-            Return fromType.IsAssignableFrom(GetType(IWebBrowser)) OrElse fromType Is GetType(INavigation)
+            Return fromType Is GetType(IWebBrowser) OrElse fromType Is GetType(INavigation)
         End Function
 
         Public Overrides Function Invoke(msg As IMessage) As IMessage
