@@ -1,14 +1,14 @@
 Public Class Main
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Main is the startup form; hidden, it leaves only the tray icon.
         Me.Visible = False
     End Sub
 
-    Private Sub QuitToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
         Form1.Show()
     End Sub
 
-    Private Sub QuitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem1.Click
+    Private Sub QuitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuitToolStripMenuItem.Click
         ' Mono's NotifyIcon leaves itself out of components, so Main's Dispose would not remove it;
         ' left to its finalizer, it reaches X after the program has shut X down.
         Me.NotifyIcon1.Dispose()

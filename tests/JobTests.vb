@@ -11,7 +11,7 @@ Public Class JobTests
     End Function
 
     Private Shared Function OpenForm1() As Form1
-        StartMain().QuitToolStripMenuItem.PerformClick()
+        StartMain().OpenToolStripMenuItem.PerformClick()
         Application.DoEvents()
         Return RTranslator.My.MyProject.Forms.Form1
     End Function
@@ -54,7 +54,7 @@ Public Class JobTests
     Public Sub QuitClosesMain()
         Dim main = StartMain(), iconRemoved = False
         AddHandler main.NotifyIcon1.Disposed, Sub() iconRemoved = True
-        main.QuitToolStripMenuItem1.PerformClick()
+        main.QuitToolStripMenuItem.PerformClick()
         Assert.True(main.IsDisposed)
         ' Left to its finalizer, the icon would reach X after the program had shut X down.
         Assert.True(iconRemoved)
