@@ -22,7 +22,7 @@ Partial Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.web = New System.Windows.Forms.WebBrowser
         Me.txt = New System.Windows.Forms.TextBox
-        Me.bntOk = New System.Windows.Forms.Button
+        Me.btnOk = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'web
@@ -40,21 +40,21 @@ Partial Class Form1
         Me.txt.Size = New System.Drawing.Size(190, 20)
         Me.txt.TabIndex = 1
         '
-        'bntOk
+        'btnOk
         '
-        Me.bntOk.Location = New System.Drawing.Point(191, 245)
-        Me.bntOk.Name = "bntOk"
-        Me.bntOk.Size = New System.Drawing.Size(50, 21)
-        Me.bntOk.TabIndex = 1
-        Me.bntOk.Text = "Ok"
-        Me.bntOk.UseVisualStyleBackColor = True
+        Me.btnOk.Location = New System.Drawing.Point(191, 245)
+        Me.btnOk.Name = "btnOk"
+        Me.btnOk.Size = New System.Drawing.Size(50, 21)
+        Me.btnOk.TabIndex = 1
+        Me.btnOk.Text = "Ok"
+        Me.btnOk.UseVisualStyleBackColor = True
         '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(242, 266)
-        Me.Controls.Add(Me.bntOk)
+        Me.Controls.Add(Me.btnOk)
         Me.Controls.Add(Me.txt)
         Me.Controls.Add(Me.web)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -66,5 +66,5 @@ Partial Class Form1
     End Sub
     Friend WithEvents web As System.Windows.Forms.WebBrowser
     Friend WithEvents txt As System.Windows.Forms.TextBox
-    Friend WithEvents bntOk As System.Windows.Forms.Button
+    Friend WithEvents btnOk As System.Windows.Forms.Button
 End Class

@@ -7,11 +7,11 @@ Public Class Form1
         Me.web.Navigate("http://info.babylon.com/cgi-bin/info.cgi?word=" + Uri.EscapeDataString(Me.txt.Text) + "&layout=combo.html&lang=5&ot=1&n=")
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bntOk.Click
+    Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         Me.web.Navigate("http://info.babylon.com/cgi-bin/info.cgi?word=" + Uri.EscapeDataString(Me.txt.Text) + "&layout=combo.html&lang=5&ot=1&n=")
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.bntOk.Select()
+        Me.btnOk.Select()
     End Sub
 End Class

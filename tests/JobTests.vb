@@ -29,14 +29,14 @@ Public Class JobTests
     Public Sub OpenShowsTheLookupWindowWithOkSelected()
         Dim form = OpenForm1()
         Assert.True(form.Visible)
-        Assert.Same(form.bntOk, form.ActiveControl)
+        Assert.Same(form.btnOk, form.ActiveControl)
     End Sub
 
     <Fact>
     Public Sub OkLooksUpTheEscapedWord()
         Dim form = OpenForm1()
         form.txt.Text = "a b&c"
-        form.bntOk.PerformClick()
+        form.btnOk.PerformClick()
         Assert.Equal(String.Format(Lookup, "a%20b%26c"), form.web.Url.AbsoluteUri)
     End Sub
 
